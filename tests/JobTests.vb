@@ -97,8 +97,9 @@ Public Class JobTests
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = before
         End Try
-        Assert.Contains("fovTop=1.03;", IO.File.ReadAllText(path))
-        Assert.Contains("fovLeft=1.83;", IO.File.ReadAllText(path))
+        Dim written = IO.File.ReadAllText(path)
+        Assert.Contains("fovTop=1.03;", written)
+        Assert.Contains("fovLeft=1.83;", written)
     End Sub
 
     <Fact>
