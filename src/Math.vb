@@ -7,7 +7,7 @@ Module Math
         Dim i As System.Globalization.NumberFormatInfo
         i = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 
-        Dim fovstring, widthstring, heightstring, gfovstring, alphafovstring, afovstring, awidestring, aheightstring, atansumtwo As String
+        Dim fovstring, widthstring, heightstring, gfovstring, alphafovstring, afovstring, awidestring, aheightstring, fovleftstring As String
         fovstring = MainForm.bxwFov.Text
         widthstring = MainForm.bxWidth.Text
         heightstring = MainForm.bxHeight.Text
@@ -20,11 +20,11 @@ Module Math
         awidestring = MainForm.awide.Text
         aheightstring = MainForm.ahigh.Text
         afovstring = (0.0174) * (CDbl(alphafovstring))
-        atansumtwo = (afovstring / CDbl(aheightstring)) * CDbl(awidestring)
+        fovleftstring = (afovstring / CDbl(aheightstring)) * CDbl(awidestring)
 
         Dim fovText, fovTextTwo As String
         fovText = "fovTop=" & System.Math.Round(CDbl(afovstring), 2) & ";"
-        fovTextTwo = "fovLeft=" & System.Math.Round(CDbl(atansumtwo), 2) & ";"
+        fovTextTwo = "fovLeft=" & System.Math.Round(CDbl(fovleftstring), 2) & ";"
 
         ' CDbl and string joining follow the current culture, so a comma separator becomes the dot
         ' the settings file expects.
@@ -36,16 +36,16 @@ Module Math
 
         Dim filename As String
         filename = MainForm.textBox1.Text
-        Dim FsO As Object, f As Object, sTexT As String, ofovone, ofovtwo As String
-        FsO = CreateObject("Scripting.FileSystemObject")
-        f = FsO.OpenTextFile(filename, 1)
-        sTexT = f.ReadAll
+        Dim fso As Object, f As Object, sText As String, ofovone, ofovtwo As String
+        fso = CreateObject("Scripting.FileSystemObject")
+        f = fso.OpenTextFile(filename, 1)
+        sText = f.ReadAll
         f.Close()
-        ofovone = System.Text.RegularExpressions.Regex.Replace(sTexT, "fovTop=.*\;", fovText)
+        ofovone = System.Text.RegularExpressions.Regex.Replace(sText, "fovTop=.*\;", fovText)
         ofovtwo = System.Text.RegularExpressions.Regex.Replace(ofovone, "fovLeft=.*\;", fovTextTwo)
         ' Mode 2 overwrites the whole file, so the text written back must still hold every other
         ' setting.
-        f = FsO.OpenTextFile(filename, 2)
+        f = fso.OpenTextFile(filename, 2)
         f.WriteLine(ofovtwo)
         f.Close()
         MsgBox("Arma Updated with FOV of " & fovstring & " degrees!")
