@@ -20,12 +20,12 @@ Public Partial Class MainForm
 		openFileDialog1.Title = "Please Select a File"
 		' Cancelling leaves textBox1 holding the previously chosen profile path.
 		If openFileDialog1.ShowDialog() = DialogResult.OK Then
-			textBox1.Text = openFileDialog1.FileName.ToString()
+			textBox1.Text = openFileDialog1.FileName
 		End If
 	End Sub
 	Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
 		Dim s As Stream = openFileDialog1.OpenFile
-		textBox1.Text = openFileDialog1.FileName.ToString()
+		textBox1.Text = openFileDialog1.FileName
 	End Sub
 	
 	Sub Button2Click(sender As Object, e As EventArgs)
