@@ -29,8 +29,7 @@ Public Partial Class MainForm
 	End Sub
 	
 	Sub Button2Click(sender As Object, e As EventArgs)
-		' System.Math has no mathcalc, so this resolves to a Math type declared in this
-		' namespace, not the imported one.
+		' Math is this program's own module: names in its namespace come before imported ones.
 		Math.mathcalc()
 	End Sub
 		
